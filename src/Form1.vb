@@ -497,13 +497,16 @@ Public Class Form1
         Else
             CheckBox4.Checked = False
         End If
+        ' Both colour rows are reset first, so a slot that the preset leaves empty does not keep
+        ' a colour set before loading.
+        Button4_Click(Nothing, Nothing)
+        Button5_Click(Nothing, Nothing)
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co1", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        ' Val gives a Double, and the "000000" string is converted to the number 0 for the
-        ' comparison. So slots saved as empty, and any value that parses to 0, leave that slot's
-        ' field and swatch untouched.
-        If Val(sType) <> "000000" Then
+        ' The text is compared, not its value: an empty slot is saved as "000000", while black is
+        ' saved as "0" and so is loaded like any other colour.
+        If sType <> "000000" Then
             ' Each slot was saved as R*65536 + G*256 + B, so the low byte is B and the high byte
             ' is R. The variable named red therefore holds B and the one named blue holds R.
             ' FromArgb(blue, green, red) puts them back in R, G, B order.
@@ -522,7 +525,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co2", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -534,7 +537,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co3", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -546,7 +549,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co4", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -558,7 +561,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co5", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -570,7 +573,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co6", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -582,7 +585,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co7", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -594,7 +597,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co8", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -606,7 +609,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co9", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -618,7 +621,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co10", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -633,7 +636,7 @@ Public Class Form1
         ' above.
         GetPrivateProfileString("FallColour", "codi1", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -645,7 +648,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi2", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -657,7 +660,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi3", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -669,7 +672,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi4", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -681,7 +684,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi5", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -693,7 +696,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi6", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -705,7 +708,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi7", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -717,7 +720,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi8", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -729,7 +732,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi9", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -741,7 +744,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi10", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If Val(sType) <> "000000" Then
+        If sType <> "000000" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)

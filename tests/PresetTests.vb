@@ -45,16 +45,21 @@ Public Class PresetTests
     <Fact>
     Sub LoadGivesBackTheSavedCommand()
         SetUp()
+        Answer(form.LabColordi4, Pick(Color.Black))
         Answer(form.PictureBox2, Choose(path, "Save"), Press("OK"))
         Click(form.Button1)
         Dim loaded = Open()
         Try
+            ' Colours set before loading, in slots that the preset leaves empty, must go.
+            Answer(loaded.LabColor2, Pick(Color.Red))
+            Answer(loaded.LabColordi1, Pick(Color.Red))
             Load(loaded)
             Click(loaded.Button1)
             Assert.Equal(form.TextBox1.Text, loaded.TextBox1.Text)
             Assert.True(loaded.CheckBox3.Checked)
             Assert.Equal(Color.Blue.ToArgb(), loaded.LabColor3.BackColor.ToArgb())
             Assert.Equal(Color.FromArgb(1, 2, 3).ToArgb(), loaded.LabColordi2.BackColor.ToArgb())
+            Assert.Equal(Color.Gainsboro, loaded.LabColor2.BackColor)
             Assert.Equal("个", loaded.Label8.Text)
         Finally
             loaded.Close()
