@@ -504,9 +504,10 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co1", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        ' The text is compared, not its value: an empty slot is saved as "000000", while black is
-        ' saved as "0" and so is loaded like any other colour.
-        If sType <> "000000" Then
+        ' Val gives a Double, and the "000000" string is converted to the number 0 for the
+        ' comparison. So a slot saved as empty, and any value that parses to 0, is skipped, except
+        ' "0", which is how black is saved.
+        If Val(sType) <> "000000" Or sType = "0" Then
             ' Each slot was saved as R*65536 + G*256 + B, so the low byte is B and the high byte
             ' is R. The variable named red therefore holds B and the one named blue holds R.
             ' FromArgb(blue, green, red) puts them back in R, G, B order.
@@ -525,7 +526,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co2", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -537,7 +538,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co3", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -549,7 +550,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co4", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -561,7 +562,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co5", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -573,7 +574,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co6", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -585,7 +586,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co7", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -597,7 +598,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co8", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -609,7 +610,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co9", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -621,7 +622,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("BoomColour", "co10", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -636,7 +637,7 @@ Public Class Form1
         ' above.
         GetPrivateProfileString("FallColour", "codi1", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -648,7 +649,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi2", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -660,7 +661,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi3", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -672,7 +673,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi4", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -684,7 +685,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi5", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -696,7 +697,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi6", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -708,7 +709,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi7", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -720,7 +721,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi8", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -732,7 +733,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi9", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
@@ -744,7 +745,7 @@ Public Class Form1
         Result = New String(CChar(" "), 100)
         GetPrivateProfileString("FallColour", "codi10", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
-        If sType <> "000000" Then
+        If Val(sType) <> "000000" Or sType = "0" Then
             Dim red = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
