@@ -509,14 +509,13 @@ Public Class Form1
         ' "0", which is how black is saved.
         If Val(sType) <> "000000" Or sType = "0" Then
             ' Each slot was saved as R*65536 + G*256 + B, so the low byte is B and the high byte
-            ' is R. The variable named red therefore holds B and the one named blue holds R.
-            ' FromArgb(blue, green, red) puts them back in R, G, B order.
-            Dim red = CInt(Val(sType) And &HFF&)
+            ' is R.
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
             ' Example: 16744448 is &HFF8000. Masking gives 0 for the low byte, (&H8000)/&H100 =
             ' 128 and (&HFF0000)/&H10000 = 255, so the swatch becomes FromArgb(255, 128, 0).
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor1.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor1.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             ' The comma stripped on save is added back here, so the loaded field has the same form
             ' as one set by clicking a swatch.
@@ -527,10 +526,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co2", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor2.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor2.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo2 = Label8.Text + ","
         End If
@@ -539,10 +538,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co3", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor3.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor3.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo3 = Label8.Text + ","
         End If
@@ -551,10 +550,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co4", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor4.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor4.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo4 = Label8.Text + ","
         End If
@@ -563,10 +562,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co5", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor5.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor5.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo5 = Label8.Text + ","
         End If
@@ -575,10 +574,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co6", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor6.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor6.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo6 = Label8.Text + ","
         End If
@@ -587,10 +586,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co7", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor7.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor7.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo7 = Label8.Text + ","
         End If
@@ -599,10 +598,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co8", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor8.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor8.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo8 = Label8.Text + ","
         End If
@@ -611,10 +610,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co9", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor9.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor9.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo9 = Label8.Text + ","
         End If
@@ -623,10 +622,10 @@ Public Class Form1
         GetPrivateProfileString("BoomColour", "co10", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColor10.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColor10.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colo10 = Label8.Text + ","
         End If
@@ -638,10 +637,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi1", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi1.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi1.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi1 = Label8.Text + ","
         End If
@@ -650,10 +649,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi2", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi2.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi2.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi2 = Label8.Text + ","
         End If
@@ -662,10 +661,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi3", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi3.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi3.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi3 = Label8.Text + ","
         End If
@@ -674,10 +673,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi4", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi4.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi4.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi4 = Label8.Text + ","
         End If
@@ -686,10 +685,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi5", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi5.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi5.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi5 = Label8.Text + ","
         End If
@@ -698,10 +697,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi6", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi6.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi6.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi6 = Label8.Text + ","
         End If
@@ -710,10 +709,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi7", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi7.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi7.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi7 = Label8.Text + ","
         End If
@@ -722,10 +721,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi8", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi8.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi8.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi8 = Label8.Text + ","
         End If
@@ -734,10 +733,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi9", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi9.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi9.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi9 = Label8.Text + ","
         End If
@@ -746,10 +745,10 @@ Public Class Form1
         GetPrivateProfileString("FallColour", "codi10", "000000", Result, 100, strPath & "\" & strName)
         sType = Strings.Left(Result, InStr(Result, Chr(0)) - 1)
         If Val(sType) <> "000000" Or sType = "0" Then
-            Dim red = CInt(Val(sType) And &HFF&)
+            Dim blue = CInt(Val(sType) And &HFF&)
             Dim green = CInt((Val(sType) And &HFF00&) / &H100&)
-            Dim blue = CInt((Val(sType) And &HFF0000) / &H10000)
-            LabColordi10.BackColor = Color.FromArgb(blue, green, red)
+            Dim red = CInt((Val(sType) And &HFF0000) / &H10000)
+            LabColordi10.BackColor = Color.FromArgb(red, green, blue)
             Label8.Text = sType
             colodi10 = Label8.Text + ","
         End If
