@@ -186,7 +186,7 @@ Public Class Form1
         ' At least one explosion colour is required. Fade colours are optional, and with none set
         ' the command carries an empty FadeColors list.
         If colo1 + colo2 + colo3 + colo4 + colo5 + colo6 + colo7 + colo8 + colo9 + colo10 = "" Then
-            MsgBox("至少选择一种 ""爆炸颜色"" 来填充烟花爆炸时颜色" & vbCrLf & "点击黑色框框内的方格(鼠标变手指)可以选择颜色", 48, "未选择颜色")
+            MsgBox("至少选择一种 ""爆炸颜色"" 来填充烟花爆炸时颜色" & vbCrLf & "点击黑色框框内的方格(鼠标变手指)可以选择颜色", MsgBoxStyle.Exclamation, "未选择颜色")
         Else : TextBox1.Text = zhonghe
         End If
     End Sub
@@ -410,7 +410,7 @@ Public Class Form1
             End If
             '掉落颜色
 
-            MsgBox("您的设置(包括颜色)已保存成功! 文件路径在:" & vbCrLf & strPath & "\" & strName & vbCrLf & "您可以将这个预设文件共享给其他玩家读取使用", 64, "预设文件保存成功")
+            MsgBox("您的设置(包括颜色)已保存成功! 文件路径在:" & vbCrLf & strPath & "\" & strName & vbCrLf & "您可以将这个预设文件共享给其他玩家读取使用", MsgBoxStyle.Information, "预设文件保存成功")
         End If
     End Sub
 
