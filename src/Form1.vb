@@ -10,6 +10,11 @@ Public Class Form1
     Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
     Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
     'INI返回函数
+    ''' <summary>
+    ''' colo1–colo10 hold the explosion colours and colodi1–colodi10 the fade colours. Each one is
+    ''' either empty (slot unused) or a decimal RGB integer followed by a comma. They start as
+    ''' Nothing, which VB concatenation and = "" both treat as an empty string.
+    ''' </summary>
     Public colo1 As String
     Public colo2 As String
     Public colo3 As String
@@ -20,11 +25,6 @@ Public Class Form1
     Public colo8 As String
     Public colo9 As String
     Public colo10 As String
-    ''' <summary>
-    ''' colo1–colo10 hold the explosion colours and colodi1–colodi10 the fade colours. Each one is
-    ''' either empty (slot unused) or a decimal RGB integer followed by a comma. They start as
-    ''' Nothing, which VB concatenation and = "" both treat as an empty string.
-    ''' </summary>
     Public colodi1 As String
     Public colodi2 As String
     Public colodi3 As String
@@ -36,11 +36,11 @@ Public Class Form1
     Public colodi9 As String
     Public colodi10 As String
     'string颜色设置
-    Private zhonghe
     ''' <summary>
     ''' These starting values are replaced on the first Timer1 tick. zhonghe is only assembled
     ''' inside that tick.
     ''' </summary>
+    Private zhonghe
     Private Wupin = "/give @p minecraft:firework_rocket"
     Private Timsj = "{Flight:1.0,Explosions:[{"
     Private Ssxiaog = "Flicker:true,"
